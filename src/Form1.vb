@@ -193,7 +193,7 @@ Public Class Form1
         ステータスラベル.Location = New System.Drawing.Point(65, 52)
 
         Me.編集中パネル1.Visible = True
-        起動して終了まで待機("notepad.exe", 変換プロファイル)
+        起動して終了まで待機("notepad.exe", """" + 変換プロファイル + """")
         Me.編集中パネル1.Visible = False
 
     End Sub
@@ -1074,7 +1074,7 @@ Public Class Form1
                 Cmdline = Cmdline.Replace("<%TemporaryFile%>", TemporaryFile)
                 Cmdline = Cmdline.Replace("<%TimeStamp%>", DateTime.Now)
 
-                ExpectedCmd = ExpectedCmd.Replace("<%AppPath%>", 実行元パス)
+                ExpectedCmd = ExpectedCmd.Replace("<%AppPath%>", 実行元パス).Trim(""""c)
 
                 If 可視選択肢1.Checked = True Then
                     起動して終了まで待機(ExpectedCmd, Cmdline)

@@ -68,7 +68,7 @@ Partial Class Version
         Me.MinimizeBox = False
         Me.Name = "Version"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "バージョン情報"
         Me.ResumeLayout(False)
 
