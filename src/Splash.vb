@@ -7,4 +7,9 @@ Public Class Splash
         Me.Label3.Text = "Version " + 現在バージョン
     End Sub
 
+    '起動中のメッセージは Form1_Load が待つ間に書かれるので、すぐに描画します
+    Private Sub Label2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.TextChanged
+        Me.Label2.Refresh()
+    End Sub
+
 End Class
