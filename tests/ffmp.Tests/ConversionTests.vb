@@ -2,9 +2,7 @@ Public Class ConversionTests
 
     'Takes the wizard to 開始の確認 with the files dropped, the folder typed and the profile chosen.
     Private Shared Sub ToTheStart(ByVal form As Form1, ByVal files As String(), ByVal output As String, ByVal profile As Integer)
-        form.次へボタン.PerformClick()
-        Handle(form, "変換動画リスト_DragDrop", form.変換動画リスト, Drop(files))
-        form.次へボタン.PerformClick()
+        ToTheDestination(form, files)
         form.保存先パス.Text = output
         form.次へボタン.PerformClick()
         form.プロファイルリスト.SelectedIndex = profile

@@ -49,6 +49,13 @@ Friend Module FormRunner
         GetType(Form1).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {sender, e})
     End Sub
 
+    'Takes the wizard from home to 保存先, with the files dropped on 変換元.
+    Friend Sub ToTheDestination(ByVal form As Form1, ByVal ParamArray files As String())
+        form.次へボタン.PerformClick()
+        Handle(form, "変換動画リスト_DragDrop", form.変換動画リスト, Drop(files))
+        form.次へボタン.PerformClick()
+    End Sub
+
     Friend Function Drop(ByVal ParamArray paths As String()) As DragEventArgs
         Return New DragEventArgs(New DataObject(DataFormats.FileDrop, paths), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None)
     End Function

@@ -44,9 +44,7 @@ Public Class WizardTests
         Dim folder As String = NewFolder()
         Dim form As Form1 = Start(folder)
         Try
-            form.次へボタン.PerformClick()
-            Handle(form, "変換動画リスト_DragDrop", form.変換動画リスト, Drop(MakeVideo(Path.Combine(folder, "a.avi"))))
-            form.次へボタン.PerformClick()
+            ToTheDestination(form, MakeVideo(Path.Combine(folder, "a.avi")))
             Assert.True(form.保存先指定画面.Visible)
             Assert.False(form.次へボタン.Enabled)
 
@@ -82,9 +80,7 @@ Public Class WizardTests
         Dim folder As String = NewFolder()
         Dim form As Form1 = Start(folder)
         Try
-            form.次へボタン.PerformClick()
-            Handle(form, "変換動画リスト_DragDrop", form.変換動画リスト, Drop(MakeVideo(Path.Combine(folder, "a.avi"))))
-            form.次へボタン.PerformClick()
+            ToTheDestination(form, MakeVideo(Path.Combine(folder, "a.avi")))
             form.保存先パス.Text = folder
             form.次へボタン.PerformClick()
             Assert.True(form.変換方法指定画面.Visible)
