@@ -13,10 +13,7 @@ Public Class ConversionTests
     Public Sub TwoFilesRunBothCommandsOfTheProfileThenShutDown()
         Dim folder As String = NewFolder(), output As String = Path.Combine(folder, "out")
         Directory.CreateDirectory(output)
-        Dim background As String = Path.Combine(folder, "back.png")
-        Using image As New Bitmap(64, 48)
-            image.Save(background, Imaging.ImageFormat.Png)
-        End Using
+        Dim background As String = Picture(folder, "back.png")
         Dim shutdownLog As String = Path.Combine(folder, "shutdown.log")
         Environment.SetEnvironmentVariable("SHUTDOWN_LOG", shutdownLog)
         Dim form As Form1 = Start(folder)

@@ -60,6 +60,15 @@ Friend Module FormRunner
         Return New DragEventArgs(New DataObject(DataFormats.FileDrop, paths), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None)
     End Function
 
+    'A 64x48 picture, saved as PNG.
+    Friend Function Picture(ByVal folder As String, ByVal name As String) As String
+        Dim file As String = Path.Combine(folder, name)
+        Using image As New Bitmap(64, 48)
+            image.Save(file, Imaging.ImageFormat.Png)
+        End Using
+        Return file
+    End Function
+
     'A second of test pattern with sound, made by ffmpeg.
     Friend Function MakeVideo(ByVal path As String) As String
         Run("ffmpeg", "-v error -y -f lavfi -i testsrc=duration=1:size=160x120:rate=10 -f lavfi -i sine=duration=1 -shortest """ + path + """")

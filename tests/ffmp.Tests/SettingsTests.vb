@@ -2,14 +2,6 @@ Imports System.Net
 
 Public Class SettingsTests
 
-    Private Shared Function Picture(ByVal folder As String, ByVal name As String) As String
-        Dim file As String = Path.Combine(folder, name)
-        Using image As New Bitmap(64, 48)
-            image.Save(file, Imaging.ImageFormat.Png)
-        End Using
-        Return file
-    End Function
-
     <Fact>
     Public Sub CompletingTheSettingsWritesThemAndReturnsHome()
         Dim folder As String = NewFolder()
