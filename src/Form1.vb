@@ -128,6 +128,7 @@ Public Class Form1
             'yesか確認
             Select Case (result)
                 Case DialogResult.Yes
+                    If 変換処理フラグ = True Then End '変換の途中なら、待機を抜けずにそのまま終了する
                 Case DialogResult.No
                     e.Cancel = True
             End Select
@@ -233,7 +234,8 @@ Public Class Form1
             ステータスラベル.Refresh()
 
             Try
-                remotever = cw.DownloadString("http://updates.example/version/ffmpeagy3.txt") 'バージョン情報リストをダウンロードする
+                remotever = cw.DownloadString("https://updates.example/version/ffmpeagy3.txt") 'バージョン情報リストをダウンロードする
+                ver(0) = CShort(Replace(remotever, ".", ""))
                 ステータスラベル.Text = "バージョン取得 -比較中"
                 ステータスラベル.Refresh()
             Catch ex As Exception
@@ -246,11 +248,11 @@ Public Class Form1
                 アップデートラベル.Visible = True
                 アップデートラベル.Refresh()
                 Me.編集中パネル1.Visible = False
+                アップデートボタン.Enabled = True
                 Exit Sub
             End Try
 
 
-            ver(0) = CShort(Replace(remotever, ".", ""))
             ver(1) = CShort(Replace(Splash.現在バージョン, ".", ""))
 
             If CInt(ver(0)) > CInt(ver(1)) Then
@@ -259,7 +261,7 @@ Public Class Form1
                 '新規バージョンがある時の処理を記述
                 Dim DLfilename As String = My.Computer.FileSystem.SpecialDirectories.Temp + "\ffmpeagy.exe"
                 Dim DLlink As String
-                DLlink = cw.DownloadString("http://updates.example/version/ffmpeagy3_downpass.txt")
+                DLlink = cw.DownloadString("https://updates.example/version/ffmpeagy3_downpass.txt")
                 If DLlink = vbNullString Then
                     MessageBox.Show("ダウンロード元の取得に失敗しました。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     cw.Dispose()
@@ -988,7 +990,10 @@ Public Class Form1
         psi.Arguments = 引数
         process_obj.StartInfo = psi
         process_obj.Start()
-        process_obj.WaitForExit()
+        Do Until process_obj.WaitForExit(100) '待つ間も画面を描き、操作に応える
+            Application.DoEvents()
+        Loop
+        process_obj.Dispose()
     End Sub
     '本関数は起動とともに非表示になります
     Private Sub 隠し起動して終了まで待機(ByVal 起動パス As String, ByVal 引数 As String)
@@ -998,7 +1003,10 @@ Public Class Form1
         psi.WindowStyle = ProcessWindowStyle.Hidden
         process_obj.StartInfo = psi
         process_obj.Start()
-        process_obj.WaitForExit()
+        Do Until process_obj.WaitForExit(100) '待つ間も画面を描き、操作に応える
+            Application.DoEvents()
+        Loop
+        process_obj.Dispose()
 
     End Sub
 
@@ -1020,6 +1028,7 @@ Public Class Form1
         画像類.Visible = False
         キャンセルボタン.Visible = False
         エンコード中画面.Visible = True
+        変換処理フラグ = True
 
         処理状態プログレスバー.Maximum = NumberOfConversion
 
@@ -1040,13 +1049,13 @@ Public Class Form1
                 'ファイル名変更 ON
                 OutputFile = 保存先パス.Text + "\" + System.IO.Path.GetFileNameWithoutExtension(InputFile) + "_enc"
                 OutputFile = OutputFile.Replace("\\", "\")
-                TemporaryFile = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Templates) + "\" + System.IO.Path.GetFileNameWithoutExtension(InputFile) + "_enc"
+                TemporaryFile = My.Computer.FileSystem.SpecialDirectories.Temp + "\" + System.IO.Path.GetFileNameWithoutExtension(InputFile) + "_enc"
                 TemporaryFile = TemporaryFile.Replace("\\", "\")
             Else
                 'ファイル名変更 OFF
                 OutputFile = 保存先パス.Text + "\" + System.IO.Path.GetFileNameWithoutExtension(InputFile)
                 OutputFile = OutputFile.Replace("\\", "\")
-                TemporaryFile = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Templates) + "\" + System.IO.Path.GetFileNameWithoutExtension(InputFile)
+                TemporaryFile = My.Computer.FileSystem.SpecialDirectories.Temp + "\" + System.IO.Path.GetFileNameWithoutExtension(InputFile)
                 TemporaryFile = TemporaryFile.Replace("\\", "\")
             End If
 
@@ -1106,6 +1115,7 @@ Public Class Form1
         エンコード中見出し.Text = "動画変換の完了"
         エンコード中説明.Text = "おつかれさまでした。" + vbNewLine + "すべての動画の変換が終了しました。" + vbNewLine + "「終了」をクリックしてください。"
         完了フラグ = True
+        変換処理フラグ = False
         終了ボタン.Visible = True
     End Sub
 #End Region

@@ -15,6 +15,7 @@ fi
 port=${UPDATE_PORT:-8732}
 mono "$here/stubs/update/bin/Debug/net48/UpdateServer.exe" "$port" >/dev/null & pids+=($!)
 export MONO_IOMAP=all PATH="$here/stubs:$PATH" http_proxy="http://127.0.0.1:$port"
+export XDG_CONFIG_HOME="$here/stubs/update/bin/Debug/net48/config"  # Mono trusts the stand-in's certificate
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 set +e
 mono "$packages/xunit.runner.console/2.9.3/tools/net462/xunit.console.exe" \

@@ -23,7 +23,14 @@ Public Class ConversionTests
             ToTheStart(form, {MakeVideo(Path.Combine(folder, "first clip.avi")), MakeVideo(Path.Combine(folder, "second.avi"))}, output, 2)
             form.ファイル名変更チェック.Checked = True
             form.終了チェック.Checked = True
-            form.次へボタン.PerformClick()
+            'The form goes on answering (here a timer's ticks) while the commands run.
+            Dim ticksWhileConverting As Integer = 0
+            Using timer As New Timer With {.Interval = 50}
+                AddHandler timer.Tick, Sub() ticksWhileConverting += 1
+                timer.Start()
+                form.次へボタン.PerformClick()
+            End Using
+            Assert.NotEqual(0, ticksWhileConverting)
 
             For Each name As String In {"first clip_enc", "second_enc"}
                 Assert.Equal(0, Run("ffprobe", "-v error """ + Path.Combine(output, name + ".mp4") + """"))

@@ -86,7 +86,7 @@ Public Class SettingsTests
         Dim proxy As IWebProxy = WebRequest.DefaultWebProxy
         Try
             form.設定ボタン.PerformClick()
-            form.アップデートボタン.PerformClick()
+            Assert.Empty(Answering(DialogResult.OK, AddressOf form.アップデートボタン.PerformClick))
             Assert.Equal("アップデートはありませんでした。", form.アップデートラベル.Text)
 
             WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:9")
