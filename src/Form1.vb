@@ -522,8 +522,7 @@ Public Class Form1
     Private Sub 画像ファイルパス_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles 画像ファイルパス.DragDrop
 
         Dim data As Object = e.Data.GetData(DataFormats.FileDrop)
-        Dim Dummy As Object = 0
-        Dim FileName As String = data(Dummy)
+        Dim FileName As String = data(0)
 
         If System.IO.File.Exists(FileName) Then
 
@@ -589,8 +588,7 @@ Public Class Form1
     Private Sub 保存先パス_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles 保存先パス.DragDrop
 
         Dim data As Object = e.Data.GetData(DataFormats.FileDrop)
-        Dim Dummy As Object = 0
-        Dim FileName As String = data(Dummy)
+        Dim FileName As String = data(0)
 
         If System.IO.Directory.Exists(FileName) Then
             保存先パス.Text = FileName
