@@ -59,7 +59,7 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Threading.Thread.Sleep(5000)
 
-        Me.Size = New System.Drawing.Point(695 - 100, 509 - 135)
+        Me.Size = New System.Drawing.Size(695 - 100, 509 - 135)
 
         Me.ホームタブ.Controls.Add(Me.ホーム)
         Me.設定タブ.Controls.Add(Me.設定)
