@@ -3,7 +3,7 @@ Imports System.IO
 Public Class Form1
 
 
-    '0.要素を一度削除
+    '要素を一度削除
     'そのあと、コレクションに追加する
     Private Sub AddItem(ByVal Control As ListBox, ByVal Item As Object)
 
